@@ -106,7 +106,7 @@ Public Class Form1
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        ChooseLanguage.ComboBox1.DrawMode = DrawMode.OwnerDrawFixed
+        Lang.ComboBox4.DrawMode = DrawMode.OwnerDrawFixed
         ' This is required for the DragEnter and DragDrop handlers below to be raised.
         Me.AllowDrop = True
 
@@ -584,8 +584,8 @@ EndOfProgress:
 
     Private Sub LanguageMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageMenuItem.Click
 
-        ChooseLanguage.Show()
-        ChooseLanguage.BringToFront()
+        Lang.Show()
+        Lang.BringToFront()
 
     End Sub
 
@@ -602,9 +602,9 @@ EndOfProgress:
 
             If Sect = "form" Or Sect = "SetAlbumName" Then
                 Lang_text = IniCtrl.x("SetAlbumName", "text", "")
-                ChooseLanguage.Text = SetAlbumName_text
+                Lang.Text = SetAlbumName_text
                 Lang_lb1 = IniCtrl.x("SetAlbumName", "lb1", "")
-                ChooseLanguage.Label5.Text = Lang_lb1
+                Lang.Label1.Text = Lang_lb1
             End If
             If Sect = "form" Or Sect = "SetAlbumName" Then
                 SetAlbumName_text = IniCtrl.x("SetAlbumName", "text", "")
@@ -702,8 +702,8 @@ EndOfProgress:
             ' box must hold at least one item.
             MsgBox("Sorry. The language file you selected was not found.You will default back to English", MsgBoxStyle.Information, Application.ProductName)
 
-            ChooseLanguage.ComboBox1.SelectedIndex = 0
-            My.Settings.LangToUse = ChooseLanguage.ComboBox1.SelectedItem.ToString
+            Lang.ComboBox4.SelectedIndex = 0
+            My.Settings.LangToUse = Lang.ComboBox4.SelectedItem.ToString
             My.Settings.Save()
         End If
 

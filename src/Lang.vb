@@ -4,6 +4,10 @@ Public Class Lang
     ''' nor hides the form.
     ''' </summary>
     Dim enter As Boolean
+    ''' <summary>
+    ''' The format of the About window's version line.
+    ''' </summary>
+    Public Const GetLength As String = "Version {0}"
 
     Sub New()
         ' Этот вызов является обязательным для конструктора.
@@ -15,7 +19,7 @@ Public Class Lang
 
     Private Sub Lang_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Get Language Strings From Disk
-        Language.GetLanguage(My.Settings.LangToUse, "Lang")
+        Form1.GetLanguage(My.Settings.LangToUse, "Lang")
 
         'Set Languages in ComboBox4
         Dim L(ImageList1.Images.Count - 1) As String
@@ -62,7 +66,7 @@ Public Class Lang
             Me.Cursor = Cursors.Default
 
             ' Get New Language Strings From Disk
-            Language.GetLanguage(ComboBox4.SelectedItem.ToString, "Lang_Setting_Form")
+            Form1.GetLanguage(ComboBox4.SelectedItem.ToString, "Lang_Setting_Form")
             ' Hidden, not closed, so this instance can be shown again.
             Me.Hide()
         End If

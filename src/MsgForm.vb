@@ -2,9 +2,9 @@ Public Class MsgForm
 
     Private Sub MsgForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Get Language Strings From Disk
-        Language.GetLanguage(My.Settings.LangToUse, "MsgForm")
+        Form1.GetLanguage(My.Settings.LangToUse, "MsgForm")
 
         ' The title comes from the strings loaded above, so keep this order.
-        Me.Text = Language.MsgForm_txt
+        Me.Text = Form1.MsgForm_txt
     End Sub
 End Class
