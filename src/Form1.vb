@@ -600,10 +600,10 @@ EndOfProgress:
 
         If IO.File.Exists(LangPath) Then
 
-            If Sect = "form" Or Sect = "SetAlbumName" Then
-                Lang_text = IniCtrl.x("SetAlbumName", "text", "")
-                Lang.Text = SetAlbumName_text
-                Lang_lb1 = IniCtrl.x("SetAlbumName", "lb1", "")
+            If Sect = "form" Or Sect = "Lang" Then
+                Lang_text = IniCtrl.x("Lang", "text", "")
+                Lang.Text = Lang_text
+                Lang_lb1 = IniCtrl.x("Lang", "lb1", "")
                 Lang.Label1.Text = Lang_lb1
             End If
             If Sect = "form" Or Sect = "SetAlbumName" Then

@@ -66,7 +66,7 @@ Public Class Lang
             Me.Cursor = Cursors.Default
 
             ' Get New Language Strings From Disk
-            Form1.GetLanguage(ComboBox4.SelectedItem.ToString, "Lang_Setting_Form")
+            Form1.GetLanguage(ComboBox4.SelectedItem.ToString, "form")
             ' Hidden, not closed, so this instance can be shown again.
             Me.Hide()
         End If
