@@ -2,10 +2,13 @@
 ''' Reads values from an INI file: [section] headers followed by key=value lines.
 ''' </summary>
 Public Class IniFile
-    Private ReadOnly FilePath As String
+    Private ReadOnly Lines() As String = {}
 
+    ''' <summary>
+    ''' Reads the file once; a missing file has no values.
+    ''' </summary>
     Public Sub New(ByVal path As String)
-        FilePath = path
+        If IO.File.Exists(path) Then Lines = IO.File.ReadAllLines(path)
     End Sub
 
     ''' <summary>
@@ -13,9 +16,8 @@ Public Class IniFile
     ''' is missing. Names are compared without regard to case.
     ''' </summary>
     Public Function x(ByVal section As String, ByVal key As String, ByVal [default] As String) As String
-        If Not IO.File.Exists(FilePath) Then Return [default]
         Dim InSection As Boolean = False
-        For Each line As String In IO.File.ReadAllLines(FilePath)
+        For Each line As String In Lines
             line = line.Trim()
             If line.StartsWith("[") AndAlso line.EndsWith("]") Then
                 InSection = String.Equals(line.Substring(1, line.Length - 2).Trim(), section, StringComparison.OrdinalIgnoreCase)
