@@ -505,13 +505,14 @@ Public Class Form1
 
         ViewAlbumButton.Visible = True
         Application.DoEvents()
-' Both the finished path and the cancelled path arrive here. Only a cancel resets the flag and the
-' progress button and reloads the albums, so the next upload starts uncancelled.
+' Both the finished path and the cancelled path arrive here. Only a cancel resets the flag, the
+' progress button and the progress bar and reloads the albums, so the next upload starts afresh.
 EndOfProgress:
         If CancelUpload = True Then
             MsgBox(Form1_msg8, MsgBoxStyle.Critical, My.Application.Info.ProductName)
             UploadProgress.Button1.Text = UploadProgress_bt1
             UploadProgress.Button1.Enabled = True
+            UploadProgress.ProgressBar1.Value = 0
             CancelUpload = False
             GetAlbums()
         End If

@@ -40,7 +40,7 @@ Partial Class UploadProgress
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(150, 12)
+        Me.Label1.Location = New System.Drawing.Point(200, 12)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(14, 17)
         Me.Label1.TabIndex = 1

@@ -124,15 +124,21 @@ Public Class JobTests
         Dim main As Form1 = Start(PhotoFolder("a.png", "b.png", "c.png", "d.png"))
         main.AlbumList.SelectedIndex = 0
         Dim progress As UploadProgress = Forms.UploadProgress
-        AddHandler progress.Label1.TextChanged,
+        Dim cancelAtTwo As EventHandler =
             Sub()
                 If progress.Label1.Text = "2" Then progress.Button1.PerformClick()
             End Sub
+        AddHandler progress.Label1.TextChanged, cancelAtTwo
         Assert.Equal({"The upload was cancelled."}, Answer(AddressOf main.UploadMenuItem.PerformClick))
         Assert.Equal(2, Directory.GetFiles(Path.Combine(store, "1"), "*.png").Length)
         Assert.Equal("Cancel", progress.Button1.Text)
         Assert.True(progress.Button1.Enabled)
         Assert.False(main.CancelUpload)
+        ' The progress window stays open; uploading again starts the bar afresh.
+        RemoveHandler progress.Label1.TextChanged, cancelAtTwo
+        main.AlbumList.SelectedIndex = 0
+        Assert.Equal({"All photos uploaded."}, Answer(AddressOf main.UploadMenuItem.PerformClick))
+        Assert.Equal(4, Directory.GetFiles(Path.Combine(store, "1"), "*.png").Length)
     End Sub
 
     <Fact>
