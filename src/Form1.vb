@@ -486,7 +486,14 @@ Public Class Form1
                 ' The album id is read from the selected item on every row. The selection must
                 ' stay set for the whole loop.
                 aid = AlbumIdList.SelectedItem.ToString
-                FacebookClient.Photos.Upload(aid, strValues(2), fileInfo)
+                Try
+                    FacebookClient.Photos.Upload(aid, strValues(2), fileInfo)
+                Catch ex As Exception
+                    ' A failed upload shows its error, then ends the run as a cancel does.
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, My.Application.Info.ProductName)
+                    CancelUpload = True
+                    GoTo EndOfProgress
+                End Try
 
                 Application.DoEvents()
                 UploadProgress.ProgressBar1.Value = UploadProgress.ProgressBar1.Value + 1
@@ -505,8 +512,9 @@ Public Class Form1
 
         ViewAlbumButton.Visible = True
         Application.DoEvents()
-' Both the finished path and the cancelled path arrive here. Only a cancel resets the flag, the
-' progress button and the progress bar and reloads the albums, so the next upload starts afresh.
+' Both the finished path and the cancelled or failed path arrive here. Only the latter resets the
+' flag, the progress button and the progress bar and reloads the albums, so the next upload starts
+' afresh.
 EndOfProgress:
         If CancelUpload = True Then
             MsgBox(Form1_msg8, MsgBoxStyle.Critical, My.Application.Info.ProductName)
@@ -576,7 +584,11 @@ EndOfProgress:
     ''' </summary>
     Public Sub CreateAlbum(ByVal an As String, ByVal al As String, ByVal ad As String)
         Dim newAlbum As Facebook.Schema.album
-        newAlbum = FacebookClient.Photos.CreateAlbum(an, al, ad)
+        Try
+            newAlbum = FacebookClient.Photos.CreateAlbum(an, al, ad)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, My.Application.Info.ProductName)
+        End Try
     End Sub
 
     Private Sub LoginMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginMenuItem.Click

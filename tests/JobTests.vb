@@ -53,6 +53,13 @@ Public Class JobTests
         Assert.Equal("Holidays", File.ReadAllLines(Path.Combine(store, "2", "album.txt"))(0))
         Assert.Equal({"Trip", "Holidays"}, AlbumNames(main))
         Assert.True(dialog.IsDisposed)
+        ' A creation that the server refuses is told, and the program goes on.
+        File.WriteAllText(Path.Combine(store, "3"), "")
+        main.CreateAlbumButton.PerformClick()
+        Dim failing As SetAlbumName = Forms.SetAlbumName
+        Assert.Single(Answer(AddressOf failing.Button2.PerformClick))
+        Assert.Equal({"Trip", "Holidays"}, AlbumNames(main))
+        Assert.True(failing.IsDisposed)
     End Sub
 
     <Fact>
@@ -115,6 +122,13 @@ Public Class JobTests
         Assert.Equal(3, Directory.GetFiles(Path.Combine(store, "2"), "*.png").Length)
         Assert.Contains(captioned, File.ReadAllLines(Path.Combine(store, "2", "captions.txt")))
         Assert.Equal("3", main.SizeList.Items(1))
+        Assert.True(main.Visible)
+        ' An upload that the server refuses shows its error, stops as a cancel does and shows the
+        ' main window again.
+        main.AlbumList.SelectedIndex = 1
+        Directory.Delete(Path.Combine(store, "2"), True)
+        Assert.Equal({"No album has the id 2", "The upload was cancelled."}, Answer(AddressOf main.UploadMenuItem.PerformClick))
+        Assert.Equal({"Empty"}, AlbumNames(main))
         Assert.True(main.Visible)
     End Sub
 
