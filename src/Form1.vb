@@ -223,6 +223,7 @@ Public Class Form1
                 End If
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, My.Application.Info.ProductName)
         End Try
     End Sub
 
@@ -377,10 +378,12 @@ Public Class Form1
                 If img IsNot Nothing Then
                     ' 150 x 120 matches the PhotoPreview box size set in the designer.
                     imgThumb = img.GetThumbnailImage(150, 120, Nothing, IntPtr.Zero)
+                    img.Dispose()
                     Me.Refresh()
                 End If
             Catch ex As Exception
                 PhotoPreview.Image = Nothing
+                imgThumb = Nothing
             End Try
             PhotoPreview.Image = imgThumb
         End If

@@ -54,6 +54,7 @@ Public Class Lang
             e.Graphics.FillRectangle(Brushes.White, e.Bounds.Left + 30, e.Bounds.Top, 125, ImageList1.ImageSize.Height)
             e.Graphics.DrawString(ImageList1.Images.Keys.Item(e.Index).ToString, fnt, Brushes.Black, e.Bounds.Left + 30, e.Bounds.Top)
         End If
+        fnt.Dispose()
     End Sub
 
     Private Sub ComboBox4_MeasureItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MeasureItemEventArgs) Handles ComboBox4.MeasureItem
