@@ -445,12 +445,12 @@ Public Class Form1
                 ' typed is committed before the rows are read. The RowCount check above guarantees
                 ' row 0 exists.
                 PhotoGrid.CurrentCell = PhotoGrid.Item(1, 0)
-                UplopadPhotos()
+                UploadPhotos()
             End If
         End If
     End Sub
 
-    Private Sub UplopadPhotos()
+    Private Sub UploadPhotos()
         ' The main form stays hidden for the whole upload and is shown again only at the end of
         ' this method.
         Me.Hide()
@@ -537,7 +537,7 @@ EndOfProgress:
         System.Diagnostics.Process.Start(uploadurl)
     End Sub
 
-    Private Sub UpdateREcordCount(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles PhotoGrid.RowsRemoved
+    Private Sub UpdateRecordCount(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles PhotoGrid.RowsRemoved
 
         ' Form1_mi2 must contain at least two space-separated words, or out(1) is out of range.
         ' Only the first two are used. For example, "Upload Photos" with 12 rows becomes "Upload
@@ -547,7 +547,7 @@ EndOfProgress:
         UploadMenuItem.Text = out(0) & " " & PhotoGrid.RowCount & " " & out(1)
     End Sub
 
-    Private Sub UpdateREcordCount(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles PhotoGrid.RowsAdded
+    Private Sub UpdateRecordCount(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles PhotoGrid.RowsAdded
         Dim out() As String
         out = Split(Form1_mi2, " ")
         UploadMenuItem.Text = out(0) & " " & PhotoGrid.RowCount & " " & out(1)
