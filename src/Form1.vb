@@ -617,54 +617,54 @@ EndOfProgress:
         If IO.File.Exists(LangPath) Then
 
             If Sect = "form" Or Sect = "Lang" Then
-                Lang_text = IniCtrl.x("Lang", "text", "")
+                Lang_text = IniCtrl.ReadValue("Lang", "text", "")
                 Lang.Text = Lang_text
-                Lang_lb1 = IniCtrl.x("Lang", "lb1", "")
+                Lang_lb1 = IniCtrl.ReadValue("Lang", "lb1", "")
                 Lang.Label1.Text = Lang_lb1
             End If
             If Sect = "form" Or Sect = "SetAlbumName" Then
-                SetAlbumName_text = IniCtrl.x("SetAlbumName", "text", "")
+                SetAlbumName_text = IniCtrl.ReadValue("SetAlbumName", "text", "")
                 SetAlbumName.Text = SetAlbumName_text
-                SetAlbumName_lb1 = IniCtrl.x("SetAlbumName", "lb1", "")
+                SetAlbumName_lb1 = IniCtrl.ReadValue("SetAlbumName", "lb1", "")
                 SetAlbumName.TextBox1.Text = SetAlbumName_lb1
-                SetAlbumName_lb2 = IniCtrl.x("SetAlbumName", "lb2", "")
+                SetAlbumName_lb2 = IniCtrl.ReadValue("SetAlbumName", "lb2", "")
                 SetAlbumName.Label1.Text = SetAlbumName_lb2
-                SetAlbumName_bt1 = IniCtrl.x("SetAlbumName", "bt1", "")
+                SetAlbumName_bt1 = IniCtrl.ReadValue("SetAlbumName", "bt1", "")
                 SetAlbumName.Button2.Text = SetAlbumName_bt1
-                SetAlbumName_bt2 = IniCtrl.x("SetAlbumName", "bt2", "")
+                SetAlbumName_bt2 = IniCtrl.ReadValue("SetAlbumName", "bt2", "")
                 SetAlbumName.Button1.Text = SetAlbumName_bt2
             End If
             If Sect = "form" Or Sect = "msgform" Then
-                MsgForm_txt = IniCtrl.x("msgform", "text", "")
-                MsgForm_lb1 = IniCtrl.x("msgform", "lb1", "")
+                MsgForm_txt = IniCtrl.ReadValue("msgform", "text", "")
+                MsgForm_lb1 = IniCtrl.ReadValue("msgform", "lb1", "")
                 MsgForm.Text = MsgForm_txt
                 MsgForm.Label1.Text = MsgForm_lb1
 
             End If
             If Sect = "form" Or Sect = "UploadProgress" Then
-                UploadProgress_txt = IniCtrl.x("UploadProgress", "text", "")
-                UploadProgress_lb1 = IniCtrl.x("UploadProgress", "lb1", "")
-                UploadProgress_bt1 = IniCtrl.x("UploadProgress", "bt1", "")
-                UploadProgress_bt2 = IniCtrl.x("UploadProgress", "bt2", "")
+                UploadProgress_txt = IniCtrl.ReadValue("UploadProgress", "text", "")
+                UploadProgress_lb1 = IniCtrl.ReadValue("UploadProgress", "lb1", "")
+                UploadProgress_bt1 = IniCtrl.ReadValue("UploadProgress", "bt1", "")
+                UploadProgress_bt2 = IniCtrl.ReadValue("UploadProgress", "bt2", "")
                 UploadProgress.Text = UploadProgress_txt
                 UploadProgress.Label4.Text = UploadProgress_lb1
                 UploadProgress.Button1.Text = UploadProgress_bt1
             End If
 
             If Sect = "form" Or Sect = "Form1" Then
-                Form1_msg1 = IniCtrl.x("Form1", "msg1", "")
-                Form1_msg2 = IniCtrl.x("Form1", "msg2", "")
-                Form1_msg3 = IniCtrl.x("Form1", "msg3", "")
-                Form1_msg4 = IniCtrl.x("Form1", "msg4", "")
-                Form1_msg5 = IniCtrl.x("Form1", "msg5", "")
-                Form1_msg6 = IniCtrl.x("Form1", "msg6", "")
-                Form1_msg7 = IniCtrl.x("Form1", "msg7", "")
-                Form1_msg8 = IniCtrl.x("Form1", "msg8", "")
-                Form1_msg9 = IniCtrl.x("Form1", "msg9", "")
-                Form1_msg10 = IniCtrl.x("Form1", "msg10", "")
-                Form1_lb1 = IniCtrl.x("Form1", "lb1", "")
-                Form1_lb2 = IniCtrl.x("Form1", "lb2", "")
-                Form1_lb3 = IniCtrl.x("Form1", "lb3", "")
+                Form1_msg1 = IniCtrl.ReadValue("Form1", "msg1", "")
+                Form1_msg2 = IniCtrl.ReadValue("Form1", "msg2", "")
+                Form1_msg3 = IniCtrl.ReadValue("Form1", "msg3", "")
+                Form1_msg4 = IniCtrl.ReadValue("Form1", "msg4", "")
+                Form1_msg5 = IniCtrl.ReadValue("Form1", "msg5", "")
+                Form1_msg6 = IniCtrl.ReadValue("Form1", "msg6", "")
+                Form1_msg7 = IniCtrl.ReadValue("Form1", "msg7", "")
+                Form1_msg8 = IniCtrl.ReadValue("Form1", "msg8", "")
+                Form1_msg9 = IniCtrl.ReadValue("Form1", "msg9", "")
+                Form1_msg10 = IniCtrl.ReadValue("Form1", "msg10", "")
+                Form1_lb1 = IniCtrl.ReadValue("Form1", "lb1", "")
+                Form1_lb2 = IniCtrl.ReadValue("Form1", "lb2", "")
+                Form1_lb3 = IniCtrl.ReadValue("Form1", "lb3", "")
 
                 AlbumSizeLabel.Text = Form1_lb1
                 RemainingLabel.Text = Form1_lb2
@@ -674,29 +674,29 @@ EndOfProgress:
                     UserNameLabel.Text = Form1_lb3 & " " & UserNameLoggedIn
                 End If
 
-                Form1_But1 = IniCtrl.x("Form1", "But1", "")
-                Form1_But2 = IniCtrl.x("Form1", "But2", "")
+                Form1_But1 = IniCtrl.ReadValue("Form1", "But1", "")
+                Form1_But2 = IniCtrl.ReadValue("Form1", "But2", "")
                 CreateAlbumButton.Text = Form1_But1
                 ViewAlbumButton.Text = Form1_But2
-                Form1_gbox1 = IniCtrl.x("Form1", "gbox1", "")
-                Form1_gbox2 = IniCtrl.x("Form1", "gbox2", "")
+                Form1_gbox1 = IniCtrl.ReadValue("Form1", "gbox1", "")
+                Form1_gbox2 = IniCtrl.ReadValue("Form1", "gbox2", "")
                 PreviewGroup.Text = Form1_gbox1
                 AlbumGroup.Text = Form1_gbox2
-                Form1_dgv0 = IniCtrl.x("Form1", "dgv0", "")
+                Form1_dgv0 = IniCtrl.ReadValue("Form1", "dgv0", "")
                 PhotoGrid.Columns(0).HeaderText = Form1_dgv0
-                Form1_dgv1 = IniCtrl.x("Form1", "dgv1", "")
+                Form1_dgv1 = IniCtrl.ReadValue("Form1", "dgv1", "")
                 PhotoGrid.Columns(1).HeaderText = Form1_dgv1
-                Form1_dgv2 = IniCtrl.x("Form1", "dgv2", "")
+                Form1_dgv2 = IniCtrl.ReadValue("Form1", "dgv2", "")
                 PhotoGrid.Columns(2).HeaderText = Form1_dgv2
-                Form1_mi1 = IniCtrl.x("Form1", "mi1", "")
-                Form1_mi2 = IniCtrl.x("Form1", "mi2", "")
-                Form1_mi3 = IniCtrl.x("Form1", "mi3", "")
-                Form1_mi4 = IniCtrl.x("Form1", "mi4", "")
-                Form1_mi5 = IniCtrl.x("Form1", "mi5", "")
-                Form1_mi6 = IniCtrl.x("Form1", "mi6", "")
-                Form1_mi7 = IniCtrl.x("Form1", "mi7", "")
-                Form1_mi8 = IniCtrl.x("Form1", "mi8", "")
-                Form1_mi9 = IniCtrl.x("Form1", "mi9", "")
+                Form1_mi1 = IniCtrl.ReadValue("Form1", "mi1", "")
+                Form1_mi2 = IniCtrl.ReadValue("Form1", "mi2", "")
+                Form1_mi3 = IniCtrl.ReadValue("Form1", "mi3", "")
+                Form1_mi4 = IniCtrl.ReadValue("Form1", "mi4", "")
+                Form1_mi5 = IniCtrl.ReadValue("Form1", "mi5", "")
+                Form1_mi6 = IniCtrl.ReadValue("Form1", "mi6", "")
+                Form1_mi7 = IniCtrl.ReadValue("Form1", "mi7", "")
+                Form1_mi8 = IniCtrl.ReadValue("Form1", "mi8", "")
+                Form1_mi9 = IniCtrl.ReadValue("Form1", "mi9", "")
 
                 SelectFolderItem.Text = Form1_mi1
                 UploadMenuItem.Text = Form1_mi2

@@ -15,7 +15,7 @@ Public Class IniFile
     ''' Returns the value of key in [section], or the default when the file, the section or the key
     ''' is missing. Names are compared without regard to case.
     ''' </summary>
-    Public Function x(ByVal section As String, ByVal key As String, ByVal [default] As String) As String
+    Public Function ReadValue(ByVal section As String, ByVal key As String, ByVal [default] As String) As String
         Dim InSection As Boolean = False
         For Each line As String In Lines
             line = line.Trim()

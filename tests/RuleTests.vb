@@ -8,11 +8,11 @@ Public Class RuleTests
         Dim file As String = Path.Combine(NewFolder(), "test.Lang")
         IO.File.WriteAllLines(file, {"[One]", "key=first", "other=x", "[Two]", " Key = second "})
         Dim ini As New IniFile(file)
-        Assert.Equal("first", ini.x("One", "key", "none"))
-        Assert.Equal("second", ini.x("two", "KEY", "none"))
-        Assert.Equal("none", ini.x("Two", "other", "none"))
-        Assert.Equal("none", ini.x("Three", "key", "none"))
-        Assert.Equal("none", New IniFile(file & ".missing").x("One", "key", "none"))
+        Assert.Equal("first", ini.ReadValue("One", "key", "none"))
+        Assert.Equal("second", ini.ReadValue("two", "KEY", "none"))
+        Assert.Equal("none", ini.ReadValue("Two", "other", "none"))
+        Assert.Equal("none", ini.ReadValue("Three", "key", "none"))
+        Assert.Equal("none", New IniFile(file & ".missing").ReadValue("One", "key", "none"))
     End Sub
 
     <Fact>
