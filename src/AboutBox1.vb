@@ -13,7 +13,7 @@ Public NotInheritable Class AboutBox1
     Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This sets the proper application information
         Me.ProductNameLabel.Text = My.Application.Info.ProductName
-        Me.VersionLabel.Text = String.Format(Lang.GetLength, My.Application.Info.Version.ToString())
+        Me.VersionLabel.Text = String.Format(Lang.VersionFormat, My.Application.Info.Version.ToString())
         Me.CopyrightLabel.Text = My.Application.Info.Copyright
         Me.CompanyLabel.Text = My.Application.Info.CompanyName
         Me.Label5.Text = My.Application.Info.Description

@@ -7,7 +7,7 @@ Public Class Lang
     ''' <summary>
     ''' The format of the About window's version line.
     ''' </summary>
-    Public Const GetLength As String = "Version {0}"
+    Public Const VersionFormat As String = "Version {0}"
 
     Sub New()
         ' Этот вызов является обязательным для конструктора.
