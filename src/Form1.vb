@@ -146,9 +146,8 @@ Public Class Form1
             UserNameLabel.Visible = True
             ProfilePicture.Visible = True
 
-            ' This is a plain call, not an event handler. After login it loads the albums and
-            ' imports ImportFolderPath if it has been set.
-            Form1_DragEnter()
+            ' After login this loads the albums and imports ImportFolderPath if it has been set.
+            LoadAlbumsAndImport()
         End If
     End Sub
 
@@ -227,7 +226,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub Form1_DragEnter()
+    Private Sub LoadAlbumsAndImport()
 
         GetAlbums()
 
@@ -558,7 +557,7 @@ EndOfProgress:
 
     End Sub
 
-    Private Sub Form1_FormDragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+    Private Sub Form1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Only file drops are accepted. Other data shows the no-drop cursor.
             e.Effect = DragDropEffects.All
@@ -568,7 +567,7 @@ EndOfProgress:
         End If
     End Sub
 
-    Private Sub Form1_DragDrop1(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+    Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         ' Only the first dropped path is imported. Any further dropped items are ignored.
         Dim file() As String = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
         MsgForm.Show()
