@@ -305,7 +305,6 @@ Public Class Form1
 
         Else
 
-            Dim DropZoneMessage As String = "drop here"
             Dim objDirectoryInfo As DirectoryInfo = New DirectoryInfo(strPath)
             ' A path that is not an existing folder, such as a single dropped file, adds nothing
             ' and shows no message.
@@ -584,10 +583,9 @@ EndOfProgress:
     ''' The album lists are not refreshed here. GetAlbums must run before the new album can be
     ''' chosen.
     ''' </summary>
-    Public Sub CreateAlbum(ByVal an As String, ByVal al As String, ByVal ad As String)
-        Dim newAlbum As Facebook.Schema.album
+    Public Sub CreateAlbum(ByVal name As String, ByVal location As String, ByVal description As String)
         Try
-            newAlbum = FacebookClient.Photos.CreateAlbum(an, al, ad)
+            FacebookClient.Photos.CreateAlbum(name, location, description)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, My.Application.Info.ProductName)
         End Try
