@@ -3,7 +3,7 @@ Public Class Lang
     ''' True only while Load sets the starting selection, so that change neither reloads the strings
     ''' nor hides the form.
     ''' </summary>
-    Dim enter As Boolean
+    Dim Loading As Boolean
     ''' <summary>
     ''' The format of the About window's version line.
     ''' </summary>
@@ -41,7 +41,7 @@ Public Class Lang
         Me.Width = ComboBox4.Width + 50
 
         ' This is needed to avoid calling ComboBox_SelectedValueChanged event
-        enter = True
+        Loading = True
         ComboBox4.SelectedItem = My.Settings.LangToUse
     End Sub
 
@@ -63,7 +63,7 @@ Public Class Lang
     End Sub
 
     Private Sub ComboBox4_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedValueChanged
-        If Not enter Then
+        If Not Loading Then
             Me.Cursor = Cursors.Default
 
             ' Get New Language Strings From Disk
@@ -74,7 +74,7 @@ Public Class Lang
 
         ' This is needed to avoid calling ComboBox_SelectedValueChanged event
         ComboBox4.SelectedItem = My.Settings.LangToUse
-        enter = False
+        Loading = False
     End Sub
 
     Private Sub ComboBox4_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox4.MouseHover
